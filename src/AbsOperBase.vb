@@ -10,14 +10,14 @@ Public MustInherit Class AbsOperBase
                 out.endPoly = afterabs
                 tutorialSection = "The_Real_Number_System.htm#Absolute_Value"
                 result = "+" & value.absNoSign()
-                Dim jutification As String = "The absolute value of " & "#" & value.str & "# is " & "#" & result & "#" & ", " & "so the absolute value symbols can be removed."
+                Dim justification As String = "The absolute value of " & "#" & value.str & "# is " & "#" & result & "#" & ", " & "so the absolute value symbols can be removed."
                 ' Only bars that stand alone, or follow just a plus, keep the result bare; any
                 ' other neighbours get it in parentheses, because the result always starts with a
                 ' sign.
                 If ((beforeabs = "" Or beforeabs = "+") And afterabs = "") Then
-                    out.add(result, jutification, 1, insideAbs.str, tutorialSection, False, False, False)
+                    out.add(result, justification, 1, insideAbs.str, tutorialSection, False, False, False)
                 Else
-                    out.add("(" & result & ")", jutification, 1, insideAbs.str, tutorialSection, False, False, False)
+                    out.add("(" & result & ")", justification, 1, insideAbs.str, tutorialSection, False, False, False)
                 End If
                 out.setTutorialLastStep(2, tutorialSection)
                 out.setTutorialLastStep(3, tutorialSection)
